@@ -245,8 +245,10 @@ L0:
         FileLys.Items.Clear()
         TELFile = 0
         TELFolder = 0
+        TELerr = 0
         ImBusy = 0
         STotal = 0
+        SDate = Now
         ' SCreate counts runs and is shown in the title when a run ends.
         SCreate = SCreate + 1
         LabErr.Text = ""
@@ -261,15 +263,15 @@ L0:
         FileLys.Items.Add("================================")
         FileLys.Items.Add("Folders: " & TELFolder)
         FileLys.Items.Add("Files: " & TELFile)
-        ' With "##,##", 1234567 shows as "1,234,567" and a total of 0 shows as an empty string.
-        FileLys.Items.Add("File Size Total: " + Format(STotal, "##,##"))
+        ' With "##,##0", 1234567 shows as "1,234,567" and a total of 0 as "0".
+        FileLys.Items.Add("File Size Total: " + Format(STotal, "##,##0"))
         FileLys.Items.Add("-------")
         sw.Stop()
         Dim ts As TimeSpan = sw.Elapsed
         Dim elapsedTime As String = String.Format("{0:00}:{1:00}:{2:00}.{3:00}",
                                           ts.Hours, ts.Minutes, ts.Seconds,
                                           ts.Milliseconds / 10)
-        ' SDate is the time the form loaded, not the time this run started.
+        ' SDate is the time this run started.
         FileLys.Items.Add(SDate & "- Stopwatch (H:M:S.ms): " + elapsedTime)
         FileLys.Items.Add("-------")
 
@@ -334,6 +336,9 @@ L0:
         If vV = 5 Then
             Dim dirs() As String = Directory.GetDirectories(strPath)
             Dim files() As String = Directory.GetFiles(strPath, strPattern)
+            ' A folder that cannot be listed leaves these empty, so the loops below are skipped.
+            If dirs Is Nothing Then dirs = {}
+            If files Is Nothing Then files = {}
 
             Dim objFileInfo As FileInfoEx = Nothing
             For Each Filename As String In files
@@ -403,6 +408,7 @@ L2:
 
         Application.DoEvents()
         DirLys.Items.Add(ErrorToString)
+        Me.Tag = strPath2  'TexPath's middle click shows the folder of the last error
         vV = 5
 
         If ExcludeLys.Items.Count - 1 >= 0 Then
@@ -486,7 +492,7 @@ loop2:
     End Function
 
 
-    Public Sub IFiles(XFile As String, XControl As Object, XIsList As Boolean, Optional XLoad As Boolean = False, Optional XSave As Boolean = False, Optional XNewTrue_AppendFalse As Boolean = False)
+    Public Sub IFiles(XFile As String, ByRef XControl As Object, XIsList As Boolean, Optional XLoad As Boolean = False, Optional XSave As Boolean = False, Optional XNewTrue_AppendFalse As Boolean = False)
         If XLoad = False And XSave = False Then Exit Sub
         ' Only the first true case runs, so XLoad takes precedence over XSave.
         Select Case True
@@ -505,7 +511,7 @@ loop2:
                     End If
                 End If
                 FileClose(1)
-            Case XSave
+            Case XSave And Not XNewTrue_AppendFalse
                 If Not XNewTrue_AppendFalse Then
                     FileOpen(1, XFile, OpenMode.Append)
                     If XIsList Then

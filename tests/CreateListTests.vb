@@ -20,4 +20,51 @@ Public Class CreateListTests
             Assert.Contains("Files: 3", lines)
         End Using
     End Sub
+
+    <Fact>
+    Sub ReportIsStampedWithThisRunAndShowsZeroTotal()
+        Using form As Form1 = Open(NewDir())
+            Threading.Thread.Sleep(1100)
+            Dim started As Date = Now.AddTicks(-(Now.Ticks Mod TimeSpan.TicksPerSecond))
+            CreateList(form, NewDir())
+            Dim lines As String() = Items(Ctl(Of ListBox)(form, "FileLys"))
+            Assert.Contains("File Size Total: 0", lines)
+            Dim stamp As String = lines.Single(Function(l) l.Contains("- Stopwatch"))
+            Assert.True(Date.Parse(stamp.Substring(0, stamp.IndexOf("- Stopwatch"))) >= started, stamp)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub FolderThatCannotBeListedIsCountedLoggedAndExcluded()
+        Dim work As String = NewDir()
+        Dim missing As String = Path.Combine(NewDir(), "missing")
+        Using form As Form1 = Open(work)
+            CreateList(form, missing)
+            Dim lines As String() = Items(Ctl(Of ListBox)(form, "FileLys"))
+            Dim errors As String() = Items(Ctl(Of ListBox)(form, "DirLys"))
+            Assert.Equal(2, errors.Length)
+            Assert.Equal("2 errors", Ctl(Of Label)(form, "LabErr").Text)
+            Assert.Equal(errors, lines.SkipWhile(Function(l) l <> "Error List: ( 2 )").Skip(1).Take(2))
+            Assert.Equal({missing.Substring(3)}, Items(Ctl(Of ListBox)(form, "ExcludeLys")))
+            Assert.Equal({missing.Substring(3)}, File.ReadAllLines(Path.Combine(work, "Exclude.Lys")))
+
+            ' Now on the exclude list, the folder is skipped and this run has no errors.
+            CreateList(form, missing)
+            Assert.Contains("Error List: ( 0 )", Items(Ctl(Of ListBox)(form, "FileLys")))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub FolderOnExcludeListIsLeftOut()
+        Dim root As String = MakeTree()
+        Dim work As String = NewDir()
+        File.WriteAllLines(Path.Combine(work, "Exclude.Lys"), {"deep"})
+        Using form As Form1 = Open(work)
+            CreateList(form, root)
+            Dim lines As String() = Items(Ctl(Of ListBox)(form, "FileLys"))
+            Assert.DoesNotContain(lines, Function(l) l.Contains("d.txt"))
+            Assert.Contains("Folders: 1", lines)
+            Assert.Contains("Files: 3", lines)
+        End Using
+    End Sub
 End Class
