@@ -453,7 +453,7 @@ L2:
 loop1:
             ' Prompts repeatedly until a blank entry. Entries already in ExT are skipped, ignoring
             ' case.
-            KK = InputBox("Type the extention to be added to the list. Leave field blank (empty) to exit", "Add a NEW extention", ExT.Left, ExT.Height)
+            KK = InputBox("Type the extention to be added to the list. Leave field blank (empty) to exit", "Add a NEW extention", , ExT.Left, ExT.Height)
             If KK <> "" Then
                 vV = 5
                 For i = 0 To ExT.Items.Count - 1
