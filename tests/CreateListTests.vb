@@ -67,4 +67,36 @@ Public Class CreateListTests
             Assert.Contains("Files: 3", lines)
         End Using
     End Sub
+
+    <Fact>
+    Sub StopEndsRunEarly()
+        Dim root As String = NewDir()
+        For i As Integer = 1 To 40
+            Directory.CreateDirectory(Path.Combine(root, "f" & i))
+            File.WriteAllText(Path.Combine(root, "f" & i, "x.txt"), "x")
+        Next
+        Using form As Form1 = Open(NewDir()), stopper As New Timer() With {.Interval = 1}
+            AddHandler stopper.Tick, Sub()
+                                         stopper.Stop()
+                                         Click(Ctl(Of Label)(form, "LabSTOP"))
+                                     End Sub
+            stopper.Start()
+            CreateList(form, root)
+            Assert.StartsWith("Busy cancelling the process....", Ctl(Of TextBox)(form, "TexPath").Text)
+            Dim files As Integer = CInt(Items(Ctl(Of ListBox)(form, "FileLys")).Single(Function(l) l.StartsWith("Files: ")).Substring(7))
+            Assert.InRange(files, 0, 39)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub ErrorCountClickShowsAndHidesErrorList()
+        Using form As Form1 = Open(NewDir())
+            Dim labErr As Label = Ctl(Of Label)(form, "LabErr")
+            Dim dirLys As ListBox = Ctl(Of ListBox)(form, "DirLys")
+            Click(labErr)
+            Assert.True(dirLys.Visible)
+            Click(labErr)
+            Assert.False(dirLys.Visible)
+        End Using
+    End Sub
 End Class

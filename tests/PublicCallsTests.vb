@@ -26,4 +26,26 @@ Public Class PublicCallsTests
             Assert.Equal({"first", "second"}, IO.File.ReadAllLines(file))
         End Using
     End Sub
+
+    <Fact>
+    Sub GetFilesShowsFolderFilesByName()
+        Dim root As String = MakeTree()
+        Using form As Form1 = Open(NewDir())
+            form.GetFiles(root)
+            Dim list As ListBox = Ctl(Of ListBox)(form, "FileLys")
+            Dim names = list.Items.Cast(Of Object).Select(Function(x) list.GetItemText(x)).OrderBy(Function(n) n)
+            Assert.Equal({"a.txt", "b.log"}, names)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub StringHelpersKeepPathAndReturnNothingForNegativeLength()
+        Using form As Form1 = Open(NewDir())
+            Assert.Equal("C:\a\", form.IStrip("C:\a\b.txt"))
+            Assert.Equal("b.txt", form.IStrip("b.txt"))
+            Assert.Null(form.ILeft("abc", -1))
+            Assert.Null(form.IRight("abc", -1))
+            Assert.Null(form.IMid("abc", 1, -1))
+        End Using
+    End Sub
 End Class

@@ -26,9 +26,15 @@ Module TestForm
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function
 
-    Function Items(list As ListBox) As String()
-        Return list.Items.Cast(Of Object).Select(Function(x) x.ToString()).ToArray()
+    ''' <summary>The items of a ListBox, ComboBox or CheckedListBox as text.</summary>
+    Function Items(list As Control) As String()
+        Return CType(CType(list, Object).Items, IEnumerable).Cast(Of Object).Select(Function(x) x.ToString()).ToArray()
     End Function
+
+    ''' <summary>Chooses the item with this text, as a user picks it from the list.</summary>
+    Sub Pick(list As ComboBox, text As String)
+        list.SelectedIndex = list.Items.IndexOf(text)
+    End Sub
 
     ''' <summary>Raises the control's Click, which has no public trigger on a Label or TextBox.</summary>
     Sub Click(c As Control)
@@ -42,6 +48,27 @@ Module TestForm
     Sub Raise(c As Control, method As String, e As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
+
+    ''' <summary>
+    ''' Answers the modal dialogs that come up next, the SaveFileDialog or an InputBox, one answer
+    ''' each: the answer is typed into the dialog's text box ("" leaves the box as shown) and its
+    ''' AcceptButton clicked. A dialog after the last answer is closed unanswered.
+    ''' </summary>
+    Function Answer(ParamArray answers As String()) As Timer
+        Dim queue As New Queue(Of String)(answers)
+        Dim timer As New Timer() With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                If dialog Is Nothing Then Return
+                If queue.Count = 0 Then dialog.Close() : Return
+                Dim text As String = queue.Dequeue()
+                If text <> "" Then dialog.Controls.OfType(Of TextBox).First().Text = text
+                CType(dialog.AcceptButton, Button).PerformClick()
+            End Sub
+        timer.Start()
+        Return timer
+    End Function
 
     ''' <summary>
     ''' A tree of two levels: a.txt (5 bytes) and b.log (3) at the top, sub\c.txt (1234) and
