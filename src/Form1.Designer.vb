@@ -354,7 +354,7 @@ Partial Class Form1
         'SaveFileDialog
         '
         Me.SaveFileDialog.DefaultExt = "txt"
-        Me.SaveFileDialog.Filter = """*.txt|*.*"""
+        Me.SaveFileDialog.Filter = "*.txt|*.*"
         '
         'ExcludeLys
         '

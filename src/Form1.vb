@@ -120,7 +120,9 @@ L0:
 
         If e.Button = MouseButtons.Left Then
 
-            If TexPath.Text = "" Then Exit Sub
+            ' A drive root such as "C:\" leaves no entry to store, and an empty entry would match
+            ' every path.
+            If Len(TexPath.Text) <= 3 Then Exit Sub
             vV = 5
             For i = 0 To ExcludeLys.Items.Count - 1
                 aKK = ExcludeLys.Items(i)
@@ -213,7 +215,7 @@ L0:
         ' A preset name lets the dialog close with OK without typing. ButGetPath keeps only the
         ' folder part.
         SaveFileDialog.FileName = "empty"
-        SaveFileDialog.ShowDialog()
+        If SaveFileDialog.ShowDialog() = DialogResult.Cancel Then Exit Sub
         If sender.Name = "ButOpenDialog" Then
             TexDest.Text = SaveFileDialog.FileName
         ElseIf sender.Name = "ButGetPath" Then
@@ -423,7 +425,8 @@ L2:
                 End If
             Next
         End If
-        If vV = 5 Then
+        ' A failing drive root is not stored: its entry would be empty and match every path.
+        If vV = 5 And Len(strPath2) > 3 Then
             ExcludeLys.Items.Add(IRight(strPath2, Len(strPath2) - 3))
             ExcludeLys.Refresh()
             FileOpen(1, MP + "Exclude.Lys", OpenMode.Append)

@@ -51,6 +51,13 @@ Public Class CreateListTests
             ' Now on the exclude list, the folder is skipped and this run has no errors.
             CreateList(form, missing)
             Assert.Contains("Error List: ( 0 )", Items(Ctl(Of ListBox)(form, "FileLys")))
+
+            ' A root of three characters that cannot be listed, as a drive that is not ready, is
+            ' logged but not stored as an (empty) exclude entry.
+            CreateList(form, "zz9")
+            Assert.Contains("Error List: ( 2 )", Items(Ctl(Of ListBox)(form, "FileLys")))
+            Assert.Equal({missing.Substring(3)}, Items(Ctl(Of ListBox)(form, "ExcludeLys")))
+            Assert.Equal({missing.Substring(3)}, File.ReadAllLines(Path.Combine(work, "Exclude.Lys")))
         End Using
     End Sub
 

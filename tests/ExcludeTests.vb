@@ -13,6 +13,9 @@ Public Class ExcludeTests
             MouseDown(exclude, MouseButtons.Left)
             texPath.Text = ""
             MouseDown(exclude, MouseButtons.Left)
+            ' A drive root has no folder part to store; an empty entry would match every path.
+            texPath.Text = "D:\"
+            MouseDown(exclude, MouseButtons.Left)
             Assert.Equal({"Temp\Old"}, Items(list))
             Assert.Equal({"Temp\Old"}, IO.File.ReadAllLines(file))
 
