@@ -361,7 +361,7 @@ L0:
                     Dim LPath As String = strPath2
                     Dim Lfil = objFileInfo.ToString
                     Dim CRT As New FileInfo(LPath + "\" + Lfil)
-                    Dim aCR = " [" & Format((CRT.Length), "##,##0") & "]-C:"
+                    Dim aCR = " [" & Format(CRT.Length, "##,##0") & "]-C:"
                     Dim aLW = CRT.CreationTime.ToString & " - A:" & CRT.LastAccessTime.ToString
 
                     STotal = STotal + CRT.Length
@@ -483,15 +483,15 @@ loop2:
     ''' </summary>
     Function ILeft(iStr As String, iPos As Integer)
         On Error Resume Next
-        Return (Microsoft.VisualBasic.Left(iStr, iPos))
+        Return Microsoft.VisualBasic.Left(iStr, iPos)
     End Function
     Function IRight(iStr As String, iPos As Integer)
         On Error Resume Next
-        Return (Microsoft.VisualBasic.Right(iStr, iPos))
+        Return Microsoft.VisualBasic.Right(iStr, iPos)
     End Function
     Function IMid(iStr As String, iStart As Integer, iPos As Integer)
         On Error Resume Next
-        Return (Microsoft.VisualBasic.Mid(iStr, iStart, iPos))
+        Return Microsoft.VisualBasic.Mid(iStr, iStart, iPos)
     End Function
 
 
